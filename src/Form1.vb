@@ -226,7 +226,7 @@ Public Class Form1
                 ' order.
                 nid = ListView_File.SelectedItems(0).SubItems(0).Text
 
-                Dim snext As Integer = nid + farray.Count
+                Dim snext As Integer = nid + farray.Count + 1
                 For i As Integer = nid To ListView_File.Items.Count - 1
                     ListView_File.Items(i).SubItems(0).Text = snext.ToString
                     snext += 1
@@ -530,7 +530,11 @@ Public Class Form1
 
     Private Sub 打开ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 打开ToolStripMenuItem.Click
         If ListView_File.SelectedItems.Count() = 0 Then Exit Sub
-        ' Opens the file with the application associated with its type.
-        System.Diagnostics.Process.Start(ListView_File.SelectedItems(0).SubItems(2).Text)
+        ' Opens the file with the application associated with its type; on Linux xdg-open finds it.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" & ListView_File.SelectedItems(0).SubItems(2).Text & """")
+        Else
+            System.Diagnostics.Process.Start(ListView_File.SelectedItems(0).SubItems(2).Text)
+        End If
     End Sub
 End Class

@@ -36,6 +36,30 @@ Friend Module Ui
         Return texts
     End Function
 
+    Function Descendants(c As Control) As IEnumerable(Of Control)
+        Return {c}.Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf Descendants))
+    End Function
+
+    ' Answers a file dialog: records the name it offers, types the files' names and presses Open or Save.
+    Function Typing(offered As List(Of String), ParamArray files As String()) As Action(Of Form)
+        Return Sub(dialog)
+                   Dim name = Descendants(dialog).OfType(Of ComboBox)().Single(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                   offered?.Add(name.Text)
+                   name.Text = If(files.Length = 1, files(0), String.Join(" ", files.Select(Function(x) """" & x & """")))
+                   Descendants(dialog).OfType(Of Button)().Single(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+               End Sub
+    End Function
+
+    ' Answers a folder dialog: records the folder it starts in, picks dir and presses OK.
+    Function Picking(started As List(Of String), dir As String) As Action(Of Form)
+        Return Sub(dialog)
+                   Dim owner As FolderBrowserDialog = dialog.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog)
+                   started.Add(owner.SelectedPath)
+                   owner.SelectedPath = dir
+                   Descendants(dialog).OfType(Of Button)().Single(Function(b) b.Text = "OK").PerformClick()
+               End Sub
+    End Function
+
     Function Shown() As Form1
         Dim f As New Form1
         f.Show()
