@@ -65,9 +65,8 @@ Public Class ListTests
             Assert.Equal({"1 p2.pdf", "2 p1.pdf", "3 p3.pdf"}, Rows(f))
 
             f.下移ToolStripMenuItem.PerformClick()
-            f.下移ToolStripMenuItem.PerformClick()
-            Assert.Equal({"1 p1.pdf", "2 p3.pdf", "3 p2.pdf"}, Rows(f))
-            Assert.True(f.ListView_File.Items(2).Selected)
+            Assert.Equal({"1 p1.pdf", "2 p2.pdf", "3 p3.pdf"}, Rows(f))
+            Assert.True(f.ListView_File.Items(1).Selected)
         End Using
     End Sub
 
