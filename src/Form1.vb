@@ -374,7 +374,12 @@ Public Class Form1
             If f.ToLower.EndsWith(".pdf") Then
                 ' Import mode is needed for the same reason. Only the first PDF in the list sets
                 ' the output version.
-                Dim fdoc As PdfDocument = PdfReader.Open(f, PdfDocumentOpenMode.Import)
+                Dim fdoc As PdfDocument
+                Try
+                    fdoc = PdfReader.Open(f, PdfDocumentOpenMode.Import)
+                Catch ex As Exception
+                    fdoc = Nothing
+                End Try
                 If fdoc Is Nothing Then
                     MessageBox.Show("打开文件[" & f & "]出错", "出错")
                     myDoc.Close()
@@ -395,7 +400,12 @@ Public Class Form1
 
             Else
 
-                Dim fimg As XImage = XImage.FromFile(f)
+                Dim fimg As XImage
+                Try
+                    fimg = XImage.FromFile(f)
+                Catch ex As Exception
+                    fimg = Nothing
+                End Try
                 If fimg Is Nothing Then
                     MessageBox.Show("打开文件[" & f & "]出错", "出错")
                     myDoc.Close()
@@ -451,7 +461,12 @@ Public Class Form1
 
     '执行创建PDF
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
-        Dim fimg As XImage = XImage.FromFile(TextBox_Img.Text)
+        Dim fimg As XImage
+        Try
+            fimg = XImage.FromFile(TextBox_Img.Text)
+        Catch ex As Exception
+            fimg = Nothing
+        End Try
         If fimg Is Nothing Then
             MessageBox.Show("源图片文件设置有误", "出错")
             Exit Sub
@@ -468,6 +483,7 @@ Public Class Form1
             Catch ex As Exception
                 '创建PDF文件设置有误
                 MessageBox.Show("创建PDF文件设置有误", "出错")
+                fimg.Dispose()
                 Exit Sub
             End Try
         End If

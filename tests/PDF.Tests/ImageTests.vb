@@ -35,10 +35,13 @@ Public Class ImageTests
     End Sub
 
     <Fact>
-    Sub ImageRejectsAnUnwritableOutput()
+    Sub ImageRejectsAMissingImageAndAnUnwritableOutput()
         Dim dir = TempDir()
         Using f = Shown()
             f.TabControl1.SelectedIndex = 2
+            f.TextBox_ImgPDF.Text = Path.Combine(dir, "own.pdf")
+            Assert.Equal({"源图片文件设置有误"}, Answering(AddressOf f.Button6.PerformClick))
+
             f.TextBox_Img.Text = MakeImage(Path.Combine(dir, "own.png"), 30, 20)
             f.TextBox_ImgPDF.Text = Path.Combine(dir, "none", "own.pdf")
             Assert.Equal({"创建PDF文件设置有误"}, Answering(AddressOf f.Button6.PerformClick))

@@ -23,7 +23,7 @@ Public Class MergeTests
     End Sub
 
     <Fact>
-    Sub MergeRejectsAnEmptyListAndAnUnwritableOutput()
+    Sub MergeRejectsAnEmptyListAnUnwritableOutputAndAMissingFile()
         Dim dir = TempDir()
         Using f = Shown()
             f.TabControl1.SelectedIndex = 1
@@ -33,6 +33,12 @@ Public Class MergeTests
             AddRow(f, MakePdf(Path.Combine(dir, "a.pdf"), 101))
             f.TextBox_MergeFile.Text = Path.Combine(dir, "none", "merged.pdf")
             Assert.Equal({"没有正确设置合并文件路径"}, Answering(AddressOf f.Button_Merge.PerformClick))
+
+            f.TextBox_MergeFile.Text = Path.Combine(dir, "merged.pdf")
+            For Each missing In {"gone.pdf", "gone.png"}
+                f.ListView_File.Items(0).SubItems(2).Text = Path.Combine(dir, missing)
+                Assert.Equal({"打开文件[" & Path.Combine(dir, missing) & "]出错"}, Answering(AddressOf f.Button_Merge.PerformClick))
+            Next
         End Using
     End Sub
 End Class
