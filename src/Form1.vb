@@ -126,7 +126,7 @@ Public Class Form1
         Dim tagDoc As PdfDocument = New PdfDocument
         tagDoc.Version = srcDoc.Version
 
-        '此处需要循环添加，但由于proDocument 可添加多页，所以需要最后保存
+        '此处需要循环添加，但由于PdfDocument 可添加多页，所以需要最后保存
         tagDoc.AddPage(srcDoc.Pages(0))
         tagDoc.AddPage(srcDoc.Pages(1))
 
@@ -372,8 +372,8 @@ Public Class Form1
         For Each t As ListViewItem In ListView_File.Items
             Dim f As String = t.SubItems(2).Text
             If f.ToLower.EndsWith(".pdf") Then
-                ' Import mode is needed for the same reason. Only the first PDF in the list sets
-                ' the output version.
+                ' Import mode lets its pages be added to the merged document. Only the first PDF
+                ' in the list sets the output version.
                 Dim fdoc As PdfDocument
                 Try
                     fdoc = PdfReader.Open(f, PdfDocumentOpenMode.Import)
